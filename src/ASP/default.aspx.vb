@@ -12,6 +12,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class admin_emergencyaccess_default_aspx
         Inherits Global.admin_emergencyaccess_default
+        Implements System.Web.SessionState.IRequiresSessionState
 
         ''' <summary>
         ''' These shared fields are filled by the first instance and then reused by every request to
@@ -1388,7 +1389,6 @@ Namespace ASP
             ' Registers the two files listed in the constructor, so an edit to either one
             ' invalidates this page.
             AddWrappedFileDependencies(__fileDependencies)
-            Me.ValidateRequestMode = System.Web.UI.ValidateRequestMode.Disabled
         End Sub
 
         <DebuggerNonUserCode()>

@@ -1,0 +1,5 @@
+<!DOCTYPE html>
+<html>
+<head><title>Error</title></head>
+<body><p>You do not hold the security administrator role needed for this page.</p></body>
+</html>
