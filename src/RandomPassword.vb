@@ -11,7 +11,7 @@ Namespace Passwordstate
         Private Const UpperCase As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZ"
         Private Const Numbers As String = "0123456789"
         ' Characters that are easily taken for one another.
-        Private Const AmbiguousChars As String = "Il1|O0oQD8B5S2Z`'"""
+        Private Const AmbiguousChars As String = "Il1|O0o"
 
         ' The word list that ships with the site, one word a line.
         Private Shared ReadOnly WordListPath As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "App_Data", "words.txt")

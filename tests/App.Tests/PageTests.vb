@@ -105,7 +105,7 @@ Public Class PageTests
             Assert.Equal(generated, page.Box("ConfirmPassword").Value)
             ' The seeded options: 12 to 20 characters of all three letter and digit classes and
             ' !@#$%^&*, with no look-alike characters.
-            Assert.Matches("^(?=.*[a-z])(?=.*[A-Z])(?=.*[0-9])(?=.*[!@#$%^&*])[a-km-zA-HJ-NP-Z2-9!@#$%^&*]{12,20}$", generated)
+            Assert.Matches("^(?=.*[a-z])(?=.*[A-Z])(?=.*[0-9])(?=.*[!@#$%^&*])[a-km-np-zA-HJ-NP-Z2-9!@#$%^&*]{12,20}$", generated)
             Assert.NotEqual(before, generated)
             before = generated
         Next

@@ -21,7 +21,7 @@ Public Class RandomPasswordTests
     Public Sub CharactersComeFromEachTickedClassWithoutLookAlikes()
         For attempt = 1 To 20
             Dim password = Characters("8", "10", True, True, True, False, False, True, True)
-            Assert.Matches("^(?=.*[a-z])(?=.*[A-Z])(?=.*[0-9])(?=.*[!@#])(?=.*[\[\]])[^Il1|O0oQD8B5S2Z]{8,10}$", password)
+            Assert.Matches("^(?=.*[a-z])(?=.*[A-Z])(?=.*[0-9])(?=.*[!@#])(?=.*[\[\]])[^Il1|O0o]{8,10}$", password)
         Next
         ' Look-alikes come back when they are allowed: digits alone, 200 of them, hold a 0 or a 1.
         Assert.Matches("[01]", Characters("200", "200", False, False, True, False, True, False, False))
