@@ -60,18 +60,19 @@ Public Class admin_emergencyaccess_default
 
 #Region "Page Events"
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' The session and the role are checked on every request, postbacks included, before any
+        ' data is loaded. Redirect with True ends the response, so users without the role never
+        ' reach PopulateFields or an event handler.
+        Common.QuerySessionStatus(Page.Request.Url.AbsolutePath)
+
+        If SecurityAdmin.QueryIfSecurityAdminRole("PS Emergency Access") = False Then
+            Response.Redirect("/error/nonsecurityadmin.aspx", True)
+        End If
+
         ' Loaded on the first request only. On postbacks the fields keep their posted or
         ' view-state values, so generated passwords and option edits are not overwritten.
         If Page.IsPostBack = False Then
-            Common.QuerySessionStatus(Page.Request.Url.AbsolutePath)
-
             litHead.Text = Environment.NewLine & Common.ReturnCSSStyling()
-
-            ' The role check runs before any data is loaded. Redirect with True ends the response,
-            ' so users without the role never reach PopulateFields.
-            If SecurityAdmin.QueryIfSecurityAdminRole("PS Emergency Access") = False Then
-                Response.Redirect("/error/nonsecurityadmin.aspx", True)
-            End If
 
             PopulateFields(True)
 
@@ -268,6 +269,10 @@ Public Class admin_emergencyaccess_default
     End Sub
 
     Protected Sub SaveButton_Click(sender As Object, e As EventArgs) Handles SaveButton.Click
+        ' Untouched masked fields post the asterisks back; those leave the stored password as it is.
+        For Each dr As DataRow In EmergencyAccess.QueryEmergencyAccessPassword().Rows
+            If Password.Text = MaskPassword(dr("EA_Password")) Then Exit Sub
+        Next
         EmergencyAccess.UpdateEmergencyAccessPassword(Password.Text)
     End Sub
 

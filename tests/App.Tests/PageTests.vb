@@ -41,6 +41,20 @@ Public Class PageTests
     <Fact>
     Public Sub UserWithoutTheRoleIsRedirected()
         AssertRedirectedTo("user", "user-pass", "/error/nonsecurityadmin.aspx")
+
+        ' A role revoked while the page is open stops the next postback too.
+        Dim audits = CLng(HostedPage.Scalar("SELECT count(*) FROM auditing"))
+        Dim page = OpenAsAdmin()
+        HostedPage.Scalar("DELETE FROM securityadminroles WHERE UserID = 1")
+        Try
+            page.Click("VisibilityButton")
+            Assert.Equal(Net.HttpStatusCode.Found, page.Response.StatusCode)
+            Assert.Equal("/error/nonsecurityadmin.aspx", page.Response.Headers.Location.OriginalString)
+            Assert.DoesNotContain(StoredPassword, page.Html)
+            Assert.Equal(audits, CLng(HostedPage.Scalar("SELECT count(*) FROM auditing")))
+        Finally
+            HostedPage.Scalar("INSERT INTO securityadminroles VALUES (1, 'PS Emergency Access')")
+        End Try
     End Sub
 
     <Fact>
@@ -115,6 +129,11 @@ Public Class PageTests
     Public Sub SaveStoresThePassword()
         Dim page = OpenAsAdmin()
         Try
+            ' The masked boxes left as they are keep the stored password.
+            page.PostBack("__EVENTTARGET", "SaveButton")
+            Assert.Equal(Net.HttpStatusCode.OK, page.Response.StatusCode)
+            Assert.Equal(StoredPassword, HostedPage.Scalar("SELECT EA_Password FROM emergencyaccess"))
+
             page.PostBack("__EVENTTARGET", "SaveButton", "Password", "Sa<ve>&1", "ConfirmPassword", "Sa<ve>&1")
             Assert.Equal(Net.HttpStatusCode.OK, page.Response.StatusCode)
             Assert.Equal("Sa<ve>&1", HostedPage.Scalar("SELECT EA_Password FROM emergencyaccess"))
