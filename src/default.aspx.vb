@@ -93,12 +93,10 @@ Public Class admin_emergencyaccess_default
     End Sub
 
     Protected Sub GeneratePasswordButton_Click(ByVal sender As Object, ByVal e As System.Web.UI.ImageClickEventArgs) Handles GeneratePasswordButton.Click
-        Dim newPassword = ""
-
-        newPassword = RandomPassword.Generate(PG_IncludeAlphaSpecial.Checked, PG_IncludeWordPhrases.Checked, MinLength.Text, MaxLength.Text, LowerCaseChars.Checked,
-                                              UpperCaseChars.Checked, NumberChars.Checked, IncludeHigherAlphaRatio.Checked, IncludeAmbiguousChars.Checked, IncludeSpecialChars.Checked, SpecialChars.Text,
-                                              IncludeBrackets.Checked, BracketChars.Text, PG_NumberOfWords.Text, PG_MaximumWordLength.Text, PG_PrefixAppendWords.Text, PG_SeparateWordsWith.Text,
-                                              0, String.Empty, PG_GeneratePattern.Checked, PG_Pattern.Text)
+        Dim newPassword = RandomPassword.Generate(PG_IncludeAlphaSpecial.Checked, PG_IncludeWordPhrases.Checked, MinLength.Text, MaxLength.Text, LowerCaseChars.Checked,
+                                                  UpperCaseChars.Checked, NumberChars.Checked, IncludeHigherAlphaRatio.Checked, IncludeAmbiguousChars.Checked, IncludeSpecialChars.Checked, SpecialChars.Text,
+                                                  IncludeBrackets.Checked, BracketChars.Text, PG_NumberOfWords.Text, PG_MaximumWordLength.Text, PG_PrefixAppendWords.Text, PG_SeparateWordsWith.Text,
+                                                  0, String.Empty, PG_GeneratePattern.Checked, PG_Pattern.Text)
 
         ' A TextBox in Password mode does not render its Text as the value, so the generated value
         ' goes into the value attribute instead.
@@ -156,12 +154,11 @@ Public Class admin_emergencyaccess_default
     ''' </summary>
     Sub PopulateFields(ByVal Masked As Boolean)
         Dim dt As DataTable
-        dt = New DataTable
         dt = EmergencyAccess.QueryEmergencyAccessPassword()
 
         If dt.Rows.Count = 0 Then
             ' redirect to error page - record not found
-            HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodBase.GetCurrentMethod().Name.ToString
+            HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodBase.GetCurrentMethod().Name
             ' Redirect with False lets the method continue, so dt is still disposed and the caller
             ' keeps running.
             Response.Redirect("/error/recordnotfound.aspx", False)
@@ -226,12 +223,11 @@ Public Class admin_emergencyaccess_default
     Sub PopulateHiddenFields()
         Dim dt As DataTable
 
-        dt = New DataTable
         dt = PasswordGenerator.QueryPasswordGeneratorOptions("0")
 
         If dt.Rows.Count = 0 Then
             ' redirect to error page - record not found
-            HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodBase.GetCurrentMethod().Name.ToString
+            HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodBase.GetCurrentMethod().Name
             Response.Redirect("/error/recordnotfound.aspx", False)
         Else
             For Each dr As DataRow In dt.Rows
