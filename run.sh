@@ -20,7 +20,11 @@ setup() {
         apt-get update -q
         DEBIAN_FRONTEND=noninteractive apt-get install -y -q $missing
     fi
-    pg_ctlcluster 15 main start 2> /dev/null || pg_ctlcluster 15 main status > /dev/null
+    # A server that was killed leaves its socket lock behind, naming a process that may not be gone yet.
+    pg_ctlcluster 15 main start 2> /dev/null || pg_ctlcluster 15 main status > /dev/null || {
+        rm -f /var/run/postgresql/.s.PGSQL.5432.lock
+        pg_ctlcluster 15 main start
+    }
     su postgres -c "psql -q -v ON_ERROR_STOP=1" <<'SQL'
 DROP DATABASE IF EXISTS emergencyaccess;
 DROP ROLE IF EXISTS emergencyaccess;
